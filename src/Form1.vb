@@ -2,7 +2,7 @@ Imports System.Net.WebRequestMethods
 
 Public Class Form1
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         System.Diagnostics.Process.Start("http://www.caldelix.example")
     End Sub
 

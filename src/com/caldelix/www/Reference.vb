@@ -10,6 +10,31 @@ Imports System.Xml.Serialization
 
 Namespace com.caldelix.www
     
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Web.Services.WebServiceBindingAttribute(Name:="CaldeLixRadioIRServiceSoap", [Namespace]:="http://www.caldelix.example/"),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Partial Public Class CaldeLixRadioIRService
+        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+        
+        Public Sub New()
+            MyBase.New
+            Me.Url = Global.TaldeRo.My.MySettings.Default.TaldeRo_com_caldelix_www_CaldeLixRadioIRService
+        End Sub
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.caldelix.example/Frequency", RequestNamespace:="http://www.caldelix.example/", ResponseNamespace:="http://www.caldelix.example/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Frequency() As Integer
+            Dim results() As Object = Me.Invoke("Frequency", New Object(-1) {})
+            Return CType(results(0),Integer)
+        End Function
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.caldelix.example/ReturnCurrentSong", RequestNamespace:="http://www.caldelix.example/", ResponseNamespace:="http://www.caldelix.example/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function ReturnCurrentSong() As String
+            Dim results() As Object = Me.Invoke("ReturnCurrentSong", New Object(-1) {})
+            Return CType(results(0),String)
+        End Function
+    End Class
+    
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
     Public Delegate Sub FrequencyCompletedEventHandler(ByVal sender As Object, ByVal e As FrequencyCompletedEventArgs)
     
@@ -21,6 +46,27 @@ Namespace com.caldelix.www
     
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
     Public Delegate Sub getLastSongsCompletedEventHandler(ByVal sender As Object, ByVal e As getLastSongsCompletedEventArgs)
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Class FrequencyCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+    End Class
     
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
