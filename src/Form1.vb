@@ -66,22 +66,26 @@ Public Class Form1
     Private WithEvents ws As New com.caldelix.www.CaldeLixRadioIRService
 
     Private Sub updateTimer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updateTimer1.Tick
-        ' Timer.Interval is in milliseconds and must be positive, so the service's Frequency value
-        ' sets the delay before the next poll.
-        updateTimer1.Interval = (ws.Frequency)
-        ' This Tick runs on the UI thread, so the form does not respond while these service calls
-        ' are in progress.
-        Dim currentlyPlayingSong As String = ws.ReturnCurrentSong
-        Dim myArray As String()
-        ' The reply must contain at least one comma. Only the first two fields are shown, and
-        ' anything after the second comma is ignored.
-        myArray = currentlyPlayingSong.Split(","c)
-        ' The tray tooltip is refreshed only while minimized. Otherwise it keeps the last text set
-        ' here, or the designer's text.
-        If Me.WindowState = FormWindowState.Minimized Then
-            NotifyIcon1.Text = "CaldeLix " + myArray(0) + " - " + myArray(1)
-        End If
-        LinkLabel1.Text = myArray(0) + " - " + myArray(1)
+        Try
+            ' Timer.Interval is in milliseconds and must be positive, so the service's Frequency value
+            ' sets the delay before the next poll.
+            updateTimer1.Interval = (ws.Frequency)
+            ' This Tick runs on the UI thread, so the form does not respond while these service calls
+            ' are in progress.
+            Dim currentlyPlayingSong As String = ws.ReturnCurrentSong
+            Dim myArray As String()
+            ' The reply must contain at least one comma. Only the first two fields are shown, and
+            ' anything after the second comma is ignored.
+            myArray = currentlyPlayingSong.Split(","c)
+            ' The tray tooltip is refreshed only while minimized, cut to the 63 characters it holds.
+            ' Otherwise it keeps the last text set here, or the designer's text.
+            If Me.WindowState = FormWindowState.Minimized Then
+                NotifyIcon1.Text = Strings.Left("CaldeLix " + myArray(0) + " - " + myArray(1), 63)
+            End If
+            LinkLabel1.Text = myArray(0) + " - " + myArray(1)
+        Catch ex As Exception
+            ' The service can't be reached or fails: the next tick asks again.
+        End Try
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
@@ -127,9 +131,11 @@ Public Class Form1
         If AxWindowsMediaPlayer1.settings.mute = True Then
             TrackBar1.Enabled = False
             Button2.Text = "Unmute"
+            ContextMenuStrip1.Items(0).Text = "Unmute"
         Else
             TrackBar1.Enabled = True
             Button2.Text = "Mute"
+            ContextMenuStrip1.Items(0).Text = "Mute"
         End If
     End Sub
 

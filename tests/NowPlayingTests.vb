@@ -16,6 +16,16 @@ Public Class NowPlayingTests
         Raise(form.updateTimer1, "OnTick", EventArgs.Empty)
         Assert.Equal("Tom & Jo <Live> - Fast & Slow", form.LinkLabel1.Text)
         Assert.Equal("CaldeLix Tom & Jo <Live> - Fast & Slow", form.NotifyIcon1.Text)
+        ' The tooltip holds 63 characters; the label takes the whole song.
+        IO.File.WriteAllText(NowPlaying, "The Extraordinarily Long Named Orchestra,A Very Long Song Title")
+        Raise(form.updateTimer1, "OnTick", EventArgs.Empty)
+        Assert.Equal("The Extraordinarily Long Named Orchestra - A Very Long Song Title", form.LinkLabel1.Text)
+        Assert.Equal("CaldeLix The Extraordinarily Long Named Orchestra - A Very Long", form.NotifyIcon1.Text)
+        ' Out of the service's reach, a tick changes nothing and raises nothing.
+        form.Close()
+        form = MainWindow(Unreachable)
+        Raise(form.updateTimer1, "OnTick", EventArgs.Empty)
+        Assert.Equal("Currently Playing", form.LinkLabel1.Text)
     End Sub
 
     <Fact>

@@ -7,22 +7,26 @@ Public MustInherit Class WindowTest
 
     Protected Const Frequency As Integer = 7000
     Protected Shared ReadOnly NowPlaying As String = IO.Path.GetTempFileName()
-    Private Shared ReadOnly ServiceUrl As String
+    Private Shared ReadOnly ServiceUrl As String = "http://localhost:" & FreePort() & "/CaldeLixRadioIRService.asmx"
+    ' Where no service answers.
+    Protected Shared ReadOnly Unreachable As String = "http://localhost:" & FreePort() & "/CaldeLixRadioIRService.asmx"
 
     Shared Sub New()
         IO.File.WriteAllText(NowPlaying, "Aurelia Quay,Harbour Lights,Night Shift,2026")
+        RadioService.RadioService.Start(New Uri(ServiceUrl).Port, Frequency, NowPlaying)
+    End Sub
+
+    Private Shared Function FreePort() As Integer
         Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         free.Start()
-        Dim port As Integer = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+        FreePort = CType(free.LocalEndpoint, Net.IPEndPoint).Port
         free.Stop()
-        RadioService.RadioService.Start(port, Frequency, NowPlaying)
-        ServiceUrl = "http://localhost:" & port & "/CaldeLixRadioIRService.asmx"
-    End Sub
+    End Function
 
     ' The main window as My.Application makes it, My.Forms' Form1, shown; its service is the
     ' one the URL setting names.
-    Protected Shared Function MainWindow() As Global.TaldeRo.Form1
-        Global.TaldeRo.My.MySettings.Default("TaldeRo_com_caldelix_www_CaldeLixRadioIRService") = ServiceUrl
+    Protected Shared Function MainWindow(Optional ByVal url As String = Nothing) As Global.TaldeRo.Form1
+        Global.TaldeRo.My.MySettings.Default("TaldeRo_com_caldelix_www_CaldeLixRadioIRService") = If(url, ServiceUrl)
         Dim form As Global.TaldeRo.Form1 = Global.TaldeRo.My.MyProject.Forms.Form1
         form.Show()
         Return form
