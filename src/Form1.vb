@@ -131,11 +131,11 @@ Public Class Form1
         If AxWindowsMediaPlayer1.settings.mute = True Then
             TrackBar1.Enabled = False
             Button2.Text = "Unmute"
-            ContextMenuStrip1.Items(0).Text = "Unmute"
+            MuteToolStripMenuItem.Text = "Unmute"
         Else
             TrackBar1.Enabled = True
             Button2.Text = "Mute"
-            ContextMenuStrip1.Items(0).Text = "Mute"
+            MuteToolStripMenuItem.Text = "Mute"
         End If
     End Sub
 
@@ -149,13 +149,11 @@ Public Class Form1
         If AxWindowsMediaPlayer1.settings.mute = True Then
             TrackBar1.Enabled = False
             Button2.Text = "Unmute"
-            ' Items(0) is MuteToolStripMenuItem because of the order given to AddRange in the
-            ' designer.
-            ContextMenuStrip1.Items(0).Text = "Unmute"
+            MuteToolStripMenuItem.Text = "Unmute"
         Else
             TrackBar1.Enabled = True
             Button2.Text = "Mute"
-            ContextMenuStrip1.Items(0).Text = "Mute"
+            MuteToolStripMenuItem.Text = "Mute"
         End If
     End Sub
 
