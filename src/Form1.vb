@@ -7,7 +7,7 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "CaldeLix Internet Radio v" + Application.ProductVersion.ToString
+        Me.Text = "CaldeLix Internet Radio v" + Application.ProductVersion
         ' The first poll happens five seconds after load. After that, the service sets the
         ' interval.
         updateTimer1.Interval = 5000
@@ -56,7 +56,7 @@ Public Class Form1
 
 
     Private Sub AxWindowsMediaPlayer1_StatusChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.StatusChange
-        Label2.Text = AxWindowsMediaPlayer1.status.ToString
+        Label2.Text = AxWindowsMediaPlayer1.status
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -69,7 +69,7 @@ Public Class Form1
         Try
             ' Timer.Interval is in milliseconds and must be positive, so the service's Frequency value
             ' sets the delay before the next poll.
-            updateTimer1.Interval = (ws.Frequency)
+            updateTimer1.Interval = ws.Frequency
             ' This Tick runs on the UI thread, so the form does not respond while these service calls
             ' are in progress.
             Dim currentlyPlayingSong As String = ws.ReturnCurrentSong

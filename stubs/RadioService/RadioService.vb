@@ -37,7 +37,7 @@ Public Module RadioService
             Case "ReturnCurrentSong"
                 result = IO.File.ReadLines(nowPlayingFile).First()
             Case Else
-                context.Response.StatusCode = 400
+                context.Response.StatusCode = HttpStatusCode.BadRequest
                 context.Response.Close()
                 Return
         End Select
