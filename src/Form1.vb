@@ -120,7 +120,7 @@ Public Class Form1
         System.Diagnostics.Process.Start("http://www.melrevio.example")
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click, MuteToolStripMenuItem.Click
         If AxWindowsMediaPlayer1.settings.mute = True Then
             AxWindowsMediaPlayer1.settings.mute = False
         Else
@@ -128,24 +128,6 @@ Public Class Form1
         End If
 
         ' The UI is set from the player's mute state after the toggle, not from the button text.
-        If AxWindowsMediaPlayer1.settings.mute = True Then
-            TrackBar1.Enabled = False
-            Button2.Text = "Unmute"
-            MuteToolStripMenuItem.Text = "Unmute"
-        Else
-            TrackBar1.Enabled = True
-            Button2.Text = "Mute"
-            MuteToolStripMenuItem.Text = "Mute"
-        End If
-    End Sub
-
-    Private Sub MuteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MuteToolStripMenuItem.Click
-        If AxWindowsMediaPlayer1.settings.mute = True Then
-            AxWindowsMediaPlayer1.settings.mute = False
-        Else
-            AxWindowsMediaPlayer1.settings.mute = True
-        End If
-
         If AxWindowsMediaPlayer1.settings.mute = True Then
             TrackBar1.Enabled = False
             Button2.Text = "Unmute"
